@@ -215,8 +215,6 @@ Public Class Form1
                 UltraScrollBar1.Value = UltraScrollBar1.Maximum - UltraScrollBar1.LargeChange
             End If
 
-            ' The thumb-track shift is computed but never applied to the axis.
-            If e.Type <> System.Windows.Forms.ScrollEventType.ThumbTrack Then
                 If e.NewValue = UltraScrollBar1.Minimum Then
                     ' "/" yields a Double, which is rounded when assigned back to the integer
                     ' bounds. A LargeChange of 10 moves both bounds by 5.
@@ -232,7 +230,6 @@ Public Class Form1
                     UltraScrollBar1.Minimum += UltraScrollBar1.LargeChange / 2
                     UltraScrollBar1.Maximum += UltraScrollBar1.LargeChange / 2
                 End If
-            End If
         End If
     End Sub
 
