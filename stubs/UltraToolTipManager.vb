@@ -34,6 +34,7 @@ Namespace Infragistics.Win.UltraWinToolTip
         Private ReadOnly _Infos As New Dictionary(Of Control, UltraToolTipInfo)
         Private ReadOnly _ToolTip As New ToolTip With {.OwnerDraw = True}
         Private ReadOnly _RestTimer As New Timer With {.Interval = 500}
+        Private ReadOnly _TitleFont As New Font(Control.DefaultFont, FontStyle.Bold)
         Private _Control As Control
         Private _Shown As UltraToolTipInfo
 
@@ -68,6 +69,7 @@ Namespace Infragistics.Win.UltraWinToolTip
             If disposing Then
                 _RestTimer.Dispose()
                 _ToolTip.Dispose()
+                _TitleFont.Dispose()
             End If
             MyBase.Dispose(disposing)
         End Sub
@@ -100,7 +102,7 @@ Namespace Infragistics.Win.UltraWinToolTip
 
         Private Sub SizeToolTip(ByVal sender As Object, ByVal e As PopupEventArgs)
             If _Shown Is Nothing Then Return
-            Dim titleSize As Size = TextRenderer.MeasureText(Title(), New Font(Control.DefaultFont, FontStyle.Bold))
+            Dim titleSize As Size = TextRenderer.MeasureText(Title(), _TitleFont)
             Dim textSize As Size = TextRenderer.MeasureText(_Shown.PlainText, Control.DefaultFont)
             e.ToolTipSize = New Size(Math.Max(titleSize.Width, textSize.Width) + 32, titleSize.Height + textSize.Height + 12)
         End Sub
@@ -112,9 +114,8 @@ Namespace Infragistics.Win.UltraWinToolTip
             e.Graphics.Clear(If(look Is Nothing, SystemColors.Info, look.BackColor))
             e.DrawBorder()
             If _Shown.Appearance IsNot Nothing AndAlso _Shown.Appearance.Image IsNot Nothing Then e.Graphics.DrawImage(_Shown.Appearance.Image, 4, 4, 16, 16)
-            Dim bold As New Font(e.Font, FontStyle.Bold)
-            e.Graphics.DrawString(Title(), bold, Brushes.Black, 24, 4)
-            e.Graphics.DrawString(_Shown.PlainText, e.Font, Brushes.Black, 24, 8 + bold.Height)
+            e.Graphics.DrawString(Title(), _TitleFont, Brushes.Black, 24, 4)
+            e.Graphics.DrawString(_Shown.PlainText, Control.DefaultFont, Brushes.Black, 24, 8 + _TitleFont.Height)
         End Sub
     End Class
 
