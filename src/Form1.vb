@@ -351,7 +351,7 @@ Public Class Form1
                 sb.AppendLine(String.Format("Item Key = '{0}'", item.Key))
                 ' The index counts the placeholder entry at position 0.
                 Dim timeEntry As GanttTimeEntry = item.Times(timeEntryIndex)
-                sb.AppendLine(String.Format("Item Key = '{0}'", timeEntry.ID))
+                sb.AppendLine(String.Format("ID = '{0}'", timeEntry.ID))
                 sb.AppendLine(String.Format("From = '{0}'", timeEntry.Start.ToString("d MMM yyyy hh:mm tt")))
                 sb.AppendLine(String.Format("To   = '{0}'", timeEntry.End.ToString("d MMM yyyy hh:mm tt")))
             End If

@@ -55,7 +55,7 @@ Friend Class GanttTimeEntryLabelRenderer
                         If dataPoint IsNot Nothing AndAlso dataPoint.Times.Count >= timeEntryIndex Then
                             Dim timeEntry As GanttTimeEntry = dataPoint.Times(timeEntryIndex)
 
-                            buf.AppendLine(String.Format("Item Key = '{0}'", timeEntry.ID))
+                            buf.AppendLine(String.Format("ID = '{0}'", timeEntry.ID))
                             ' Hours are on a 12-hour clock with an AM/PM marker, and the month
                             ' name follows the current culture.
                             buf.AppendLine(String.Format("From = '{0}'", timeEntry.Start.ToString("d MMM yyyy hh:mm tt")))

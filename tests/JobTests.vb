@@ -130,7 +130,7 @@ Public Class JobTests
             Assert.Equal("1.1", tip.ToolTipTitle)
             Assert.Equal(Color.MistyRose, CType(tip.Appearance, Appearance).BackColor)
             Assert.NotNull(tip.Appearance.Image)
-            Assert.Equal("<hr/>Series Key = '1'<br/>Item Key = '1.1'<br/>Item Key = '1001001'<br/>From = '6 Apr 2010 11:00 AM'<br/>To   = '6 Apr 2010 12:00 PM'<br/>", tip.ToolTipTextFormatted)
+            Assert.Equal("<hr/>Series Key = '1'<br/>Item Key = '1.1'<br/>ID = '1001001'<br/>From = '6 Apr 2010 11:00 AM'<br/>To   = '6 Apr 2010 12:00 PM'<br/>", tip.ToolTipTextFormatted)
 
             MoveTo(form, New Point(1, 1))
             Assert.Null(form.UltraToolTipManager1.GetUltraToolTip(c))
@@ -148,7 +148,7 @@ Public Class JobTests
             Dim box = DataBoxes(Draw(form))(1)
             Dim context As New Hashtable(box.Tags) From {{"SERIES_LABEL", "1"}, {"ITEM_LABEL", "1.1"}}
             Dim renderer As IRenderLabel = CType(c.LabelHash(c.Tooltips.FormatString.Trim("<"c, ">"c)), IRenderLabel)
-            Dim lines = {"Series Key = '1'", "Item Key = '1.1'", "Item Key = '1001002'", "From = '6 Apr 2010 01:00 PM'", "To   = '6 Apr 2010 03:00 PM'", ""}
+            Dim lines = {"Series Key = '1'", "Item Key = '1.1'", "ID = '1001002'", "From = '6 Apr 2010 01:00 PM'", "To   = '6 Apr 2010 03:00 PM'", ""}
             Assert.Equal(String.Join(Environment.NewLine, lines), renderer.ToString(context))
         End Using
     End Sub
