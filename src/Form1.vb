@@ -107,9 +107,9 @@ Public Class Form1
             b.PE.Fill = _LineColor
             ' A fill opacity of 200 out of 255 keeps the fill partly see-through, while the stroke
             ' stays fully opaque.
-            b.PE.FillOpacity = CByte(200)
-            b.PE.StrokeWidth = CInt(1)
-            b.PE.StrokeOpacity = CByte(255)
+            b.PE.FillOpacity = 200
+            b.PE.StrokeWidth = 1
+            b.PE.StrokeOpacity = 255
             b.PE.Stroke = _LineColor
             b.Caps = PCaps.HitTest
             e.SceneGraph.Add(b)
@@ -358,7 +358,7 @@ Public Class Form1
 
             With ultraToolTip
                 .ToolTipTitle = itemKey
-                .Appearance = DirectCast(_ToolTipAppearance, AppearanceBase)
+                .Appearance = _ToolTipAppearance
                 .Appearance.Image = My.Resources.Employee
                 ' The formatted text is markup, so the line breaks from AppendLine become "<br/>".
                 .ToolTipTextFormatted = sb.ToString.Replace(Environment.NewLine, "<br/>")
