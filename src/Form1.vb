@@ -191,7 +191,6 @@ Public Class Form1
     Private Sub UltraScrollBar1_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles UltraScrollBar1.Scroll
         If UltraScrollBar1.Minimum <= e.NewValue And e.NewValue <= UltraScrollBar1.Maximum Then
             Dim sv As DateTime = New DateTime(CType(UltraChart1.Axis.X.RangeMin, Long))
-            Dim ev As DateTime = New DateTime(CType(UltraChart1.Axis.X.RangeMax, Long))
             Dim spacing As Double = UltraChart1.Axis.X.RangeMax - UltraChart1.Axis.X.RangeMin
 
             ' Large steps move the window by days. Small steps and thumb moves move it by hours,
