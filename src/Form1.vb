@@ -272,20 +272,20 @@ Public Class Form1
 
                     ' Each item starts series + item hours after the base, so series 1, item 2
                     ' starts 3 hours later.
-                    Dim currentDataTime As DateTime = baseDatetime.AddHours(series + item)
-                    Dim itemEndDateTime As DateTime = currentDataTime
+                    Dim currentDateTime As DateTime = baseDatetime.AddHours(series + item)
+                    Dim itemEndDateTime As DateTime = currentDateTime
                     For time As Integer = 1 To CType(nudTimesPerItem.Value, Integer)
                         ' Entry number k lasts k hours. From base+2h this gives 2–3, 4–6, 7–10.
-                        itemEndDateTime = currentDataTime.AddHours(time)
+                        itemEndDateTime = currentDateTime.AddHours(time)
                         ' Each part is padded to three digits, so series 2, item 3, time 4 gives
                         ' "002003004" and ID 2003004. IDs stay distinct only while every counter
                         ' stays below 1000.
                         Dim id As String = series.ToString("000") & item.ToString("000") & time.ToString("000")
                         Dim timeID As Integer = Int32.Parse(id)
-                        Dim gte As New GanttTimeEntry(currentDataTime, itemEndDateTime, timeID, -1, String.Format("{0}.{1}", series, item), 100)
+                        Dim gte As New GanttTimeEntry(currentDateTime, itemEndDateTime, timeID, -1, String.Format("{0}.{1}", series, item), 100)
                         gi.Times.Add(gte)
                         ' The next entry starts one hour after this one ends.
-                        currentDataTime = itemEndDateTime.AddHours(1)
+                        currentDateTime = itemEndDateTime.AddHours(1)
                     Next
                 Next
                 UltraChart1.Series.Add(s)

@@ -44,11 +44,11 @@ Friend Class GanttTimeEntryLabelRenderer
 
                 If _GanttChart IsNot Nothing AndAlso _GanttChart.Series IsNot Nothing AndAlso seriesKey IsNot Nothing AndAlso seriesKey.Length > 0 Then
                     ' CType throws if the series under this key is not a GanttSeries.
-                    Dim timeEntryItem As GanttSeries = CType(_GanttChart.Series.FromKey(seriesKey), GanttSeries)
-                    If timeEntryItem IsNot Nothing Then
-                        buf.AppendLine(String.Format("Series Key = '{0}'", timeEntryItem.Key))
+                    Dim series As GanttSeries = CType(_GanttChart.Series.FromKey(seriesKey), GanttSeries)
+                    If series IsNot Nothing Then
+                        buf.AppendLine(String.Format("Series Key = '{0}'", series.Key))
 
-                        Dim dataPoint As GanttItem = timeEntryItem.Items.FromKey(dataPointKey)
+                        Dim dataPoint As GanttItem = series.Items.FromKey(dataPointKey)
                         If dataPoint IsNot Nothing Then
                             buf.AppendLine(String.Format("Item Key = '{0}'", dataPoint.Key))
                         End If
